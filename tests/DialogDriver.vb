@@ -1,0 +1,47 @@
+Imports System.Reflection
+
+''' <summary>
+''' Answers the modal windows that a form opens while a test drives it, so that no test hangs:
+''' each message box is recorded and its first button (OK or Yes) pressed, and each other dialog is
+''' handed to the next action that the test queued with OnDialog.
+''' </summary>
+Friend Class DialogDriver
+    Implements IDisposable
+
+    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _handled As New HashSet(Of Form)
+    Private ReadOnly _dialogActions As New Queue(Of Action(Of Form))
+
+    ''' <summary>
+    ''' Caption and text of each message box, in the order they appeared.
+    ''' </summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Public Sub New()
+        _timer.Start()
+    End Sub
+
+    Public Sub OnDialog(ByVal action As Action(Of Form))
+        _dialogActions.Enqueue(action)
+    End Sub
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not dialog.Modal OrElse Not dialog.Visible OrElse Not _handled.Add(dialog) Then Continue For
+            If dialog.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(dialog.Text & ": " & CStr(Field(dialog, "msgbox_text")))
+                CType(Field(dialog, "buttons"), Button())(0).PerformClick()
+            ElseIf _dialogActions.Count > 0 Then
+                _dialogActions.Dequeue()(dialog)
+            End If
+        Next
+    End Sub
+
+    Private Shared Function Field(ByVal dialog As Form, ByVal name As String) As Object
+        Return dialog.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+End Class
