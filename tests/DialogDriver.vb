@@ -3,7 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the modal windows that a form opens while a test drives it, so that no test hangs:
 ''' each message box is recorded and its first button (OK or Yes) pressed, and each other dialog is
-''' handed to the next action that the test queued with OnDialog.
+''' handed to the next action that the test queued with OnDialog. A failure inside an action closes
+''' that dialog and is thrown again when the driver is disposed.
 ''' </summary>
 Friend Class DialogDriver
     Implements IDisposable
@@ -11,6 +12,7 @@ Friend Class DialogDriver
     Private WithEvents _timer As New Timer With {.Interval = 50}
     Private ReadOnly _handled As New HashSet(Of Form)
     Private ReadOnly _dialogActions As New Queue(Of Action(Of Form))
+    Private _failure As Exception
 
     ''' <summary>
     ''' Caption and text of each message box, in the order they appeared.
@@ -32,7 +34,18 @@ Friend Class DialogDriver
                 Messages.Add(dialog.Text & ": " & CStr(Field(dialog, "msgbox_text")))
                 CType(Field(dialog, "buttons"), Button())(0).PerformClick()
             ElseIf _dialogActions.Count > 0 Then
-                _dialogActions.Dequeue()(dialog)
+                ' Mono does not re-enter a timer's Tick, so a second timer answers what the action opens.
+                Dim nested As New Timer With {.Interval = _timer.Interval}
+                AddHandler nested.Tick, AddressOf Answer
+                nested.Start()
+                Try
+                    _dialogActions.Dequeue()(dialog)
+                Catch ex As Exception
+                    If _failure Is Nothing Then _failure = ex
+                    dialog.Close()
+                Finally
+                    nested.Dispose()
+                End Try
             End If
         Next
     End Sub
@@ -43,5 +56,6 @@ Friend Class DialogDriver
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Dispose()
+        If _failure IsNot Nothing Then Throw New Exception("A dialog action failed.", _failure)
     End Sub
 End Class
