@@ -83,12 +83,12 @@ Friend Class frmInventoryStoreMaterialMapping
         txtInventoryAccountCode.Text = dtShopData.Rows(cboShopName.SelectedIndex).Item("AccountCode")
         ' Stored types are 1-based and the combo index is the value minus 1. For example, stored 2
         ' selects index 1. Otherwise the first entry is shown.
-        If cboAPExportGRPType.Items.Count > dtShopData.Rows(cboShopName.SelectedIndex).Item("AP_ExportGRPType") Then
+        If cboAPExportGRPType.Items.Count >= dtShopData.Rows(cboShopName.SelectedIndex).Item("AP_ExportGRPType") Then
             cboAPExportGRPType.SelectedIndex = dtShopData.Rows(cboShopName.SelectedIndex).Item("AP_ExportGRPType") - 1
         Else
             cboAPExportGRPType.SelectedIndex = 0
         End If
-        If cboGLExportType.Items.Count > dtShopData.Rows(cboShopName.SelectedIndex).Item("GL_ExportType") Then
+        If cboGLExportType.Items.Count >= dtShopData.Rows(cboShopName.SelectedIndex).Item("GL_ExportType") Then
             cboGLExportType.SelectedIndex = dtShopData.Rows(cboShopName.SelectedIndex).Item("GL_ExportType") - 1
         Else
             cboGLExportType.SelectedIndex = 0

@@ -101,7 +101,7 @@ Friend Class frmListPaymentMapping
         If DefaultConnCMC Is Nothing = True Then
             dtTranCode = New DataTable
         Else
-            dtTranCode = New DataTable
+            dtTranCode = ExportDataSQL.CMC_ListTranList(DefaultDBUtil, DefaultConnCMC)
         End If
 
         ' With no codes in dtTranCode, the free-text box is shown. Otherwise a combo is shown,

@@ -94,7 +94,7 @@ Friend Class frmListShiftMapping
         If DefaultConnCMC Is Nothing Then
             dtTranCode = New DataTable
         Else
-            dtTranCode = New DataTable
+            dtTranCode = ExportDataSQL.CMC_ListTranList(DefaultDBUtil, DefaultConnCMC)
         End If
         ' With no rows, the tran code is typed in the text box. Otherwise it is picked from the
         ' combo.

@@ -73,7 +73,7 @@ Partial Class frmMultiplePaymentMappingSetting
         If GlobalVariable.DefaultConnCMC Is Nothing Then
             dtTranCode = New DataTable
         Else
-            dtTranCode = New DataTable
+            dtTranCode = ExportDataSQL.CMC_ListTranList(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConnCMC)
         End If
 
         If dtTranCode.Rows.Count = 0 Then
@@ -184,6 +184,7 @@ Partial Class frmMultiplePaymentMappingSetting
                 If i = _dtPaymentMapping.Rows.Count Then
 
                 ElseIf lvwDisplayPaymentMapping.Items(i).Checked Then
+                    ExportDataSQL.DeletePMSCMCPaymentMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, trans, product_level_id, _dtPaymentMapping.Rows(i).Item("PayTypeID"), _dtPaymentMapping.Rows(i).Item("CreditCardTypeID"))
                     dataString &= _dtPaymentMapping.Rows(i).Item("PayTypeID") & ", "
                     sbVal.Append("(" & ExportDataSQL.StringForAddPMSCMCPaymentMapping(product_level_id, _dtPaymentMapping.Rows(i).Item("PayTypeID"), _dtPaymentMapping.Rows(i).Item("CreditCardTypeID"), CStr(Me.txtDummyRoom.Text), CStr(tranCode), date_Add) & "), ")
                     cnt += 1

@@ -40,6 +40,7 @@ Friend Class DialogDriver
                 nested.Start()
                 Try
                     _dialogActions.Dequeue()(dialog)
+                    If dialog.Visible Then Throw New InvalidOperationException(dialog.Name & " was left open: " & String.Join(" | ", Messages))
                 Catch ex As Exception
                     If _failure Is Nothing Then _failure = ex
                     dialog.Close()

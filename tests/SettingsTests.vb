@@ -193,16 +193,6 @@ Public Class SettingsTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Clicks a cell of the grid as the mouse does, through the control's own click handling.
-    ''' </summary>
-    Private Shared Sub ClickCell(ByVal table As XPTable.Models.Table, ByVal row As Integer, ByVal column As Integer)
-        Dim x As Integer = table.ColumnModel.Columns.Take(column).Sum(Function(c) c.Width) + 2
-        Dim y As Integer = table.ColumnModel.HeaderHeight + row * table.TableModel.RowHeight + 2
-        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(table, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-    End Sub
-
     <Fact>
     Public Sub ApiUrlIsEditedFromItsRowAndCancelLeavesItAsItWas()
         TestDatabase.Reset()

@@ -23,6 +23,16 @@ Friend Module TestDatabase
         GlobalVariable.DefaultConn = GlobalVariable.DefaultDBUtil.EstablishConnection(SERVER, POS_DB)
     End Sub
 
+    ''' <summary>
+    ''' Points the sale settings at the hotel test database and connects DefaultConnCMC as the
+    ''' program does after a connect.
+    ''' </summary>
+    Public Sub ConnectHotel()
+        Execute(POS_DB, "Insert Into PMSCMC_ConfigSetting(ID, CMCIPAddress, CMCDBName, DBPortNo, UserName, Password) Values (1, @p0, @p1, '', @p2, @p3)",
+                SERVER, HOTEL_DB, CDBUtil.POS_USER, CDBUtil.POS_PASSWORD)
+        ExportDataUtilModule.TryToConnectToCMCDatabase()
+    End Sub
+
     Public Sub Recreate(ByVal database As String, ByVal ParamArray schemaFiles() As String)
         Execute("", "DROP DATABASE IF EXISTS " & database & "; CREATE DATABASE " & database)
         For Each file As String In schemaFiles
