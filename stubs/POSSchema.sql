@@ -71,3 +71,78 @@ CREATE TABLE IF NOT EXISTS DocumentTypeGroup (
     GroupName VARCHAR(100),
     Ordering INT NOT NULL DEFAULT 0
 );
+
+CREATE TABLE IF NOT EXISTS Materials (
+    MaterialID INT NOT NULL PRIMARY KEY,
+    MaterialDeptID INT NOT NULL,
+    MaterialCode VARCHAR(50),
+    MaterialName VARCHAR(100)
+);
+
+CREATE TABLE IF NOT EXISTS Vendors (
+    VendorID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+    ShopID INT NOT NULL,
+    VendorCode VARCHAR(50) NOT NULL UNIQUE,
+    VendorName VARCHAR(100)
+);
+
+-- Receipts. ExportStatus 2 marks a receipt that was sent to the hotel system.
+CREATE TABLE IF NOT EXISTS OrderTransaction (
+    TransactionID INT NOT NULL PRIMARY KEY,
+    ProductLevelID INT NOT NULL,
+    SaleDate DATE NOT NULL,
+    DocumentTypeHeader VARCHAR(10),
+    ReceiptYear INT NOT NULL,
+    ReceiptMonth INT NOT NULL,
+    ReceiptID INT NOT NULL,
+    ReceiptPayPrice DECIMAL(18, 2) NOT NULL DEFAULT 0,
+    OpenTime DATETIME NOT NULL,
+    PaidTime DATETIME NOT NULL,
+    ExportStatus INT NOT NULL DEFAULT 0
+);
+
+-- Stock documents of an inventory (ShopID) and their lines. ExportToAPStatus 2 marks a
+-- document that was exported to AP.
+CREATE TABLE IF NOT EXISTS Document (
+    DocumentID INT NOT NULL,
+    ShopID INT NOT NULL,
+    DocumentTypeID INT NOT NULL,
+    DocumentNumber INT NOT NULL,
+    DocumentDate DATE NOT NULL,
+    VendorID INT,
+    InvoiceRef VARCHAR(50),
+    Remark VARCHAR(255),
+    ExportToAPStatus INT NOT NULL DEFAULT 0,
+    PRIMARY KEY (DocumentID, ShopID)
+);
+
+CREATE TABLE IF NOT EXISTS DocDetail (
+    DocumentID INT NOT NULL,
+    ShopID INT NOT NULL,
+    MaterialID INT NOT NULL,
+    Amount DECIMAL(18, 4) NOT NULL DEFAULT 0,
+    TotalPrice DECIMAL(18, 2) NOT NULL DEFAULT 0,
+    PRIMARY KEY (DocumentID, ShopID, MaterialID)
+);
+
+-- Monthly stock documents: the cost of what each material of an inventory used in a month.
+-- ExportToGLStatus 2 marks a document that was exported to GL.
+CREATE TABLE IF NOT EXISTS MonthlyStockDocument (
+    DocumentID INT NOT NULL,
+    ShopID INT NOT NULL,
+    DocumentNumber INT NOT NULL,
+    DocumentMonth INT NOT NULL,
+    DocumentYear INT NOT NULL,
+    DocumentDate DATE NOT NULL,
+    Remark VARCHAR(255),
+    ExportToGLStatus INT NOT NULL DEFAULT 0,
+    PRIMARY KEY (DocumentID, ShopID)
+);
+
+CREATE TABLE IF NOT EXISTS MonthlyStockDetail (
+    DocumentID INT NOT NULL,
+    ShopID INT NOT NULL,
+    MaterialID INT NOT NULL,
+    UseCost DECIMAL(18, 2) NOT NULL DEFAULT 0,
+    PRIMARY KEY (DocumentID, ShopID, MaterialID)
+);

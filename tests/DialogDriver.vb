@@ -57,6 +57,10 @@ Friend Class DialogDriver
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Dispose()
+        ' The program does not dispose its dialogs; Mono's finalizer thread would, and can crash.
+        For Each dialog As Form In _handled
+            dialog.Dispose()
+        Next
         If _failure IsNot Nothing Then Throw New Exception("A dialog action failed.", _failure)
     End Sub
 End Class
