@@ -46,20 +46,13 @@ Namespace POSInventoryLinkToComanche
         ''' </summary>
         Public Shared Function AP_SearchDocumentForExportToAP(ByVal dbUtil As CDBUtil, ByVal conn As MySqlConnection, ByVal inventoryList As String, ByVal startDate As Date, ByVal endDate As Date, _
                                                               ByVal documentTypes As String, ByVal onlyNotExported As Boolean, ByRef documents As List(Of DocumentToComanche_Data), ByRef result As String) As Boolean
-            Try
-                Dim values As New List(Of Object) From {startDate, endDate}
-                Dim sql As String = "Select d.DocumentID, d.ShopID, d.DocumentNumber, d.DocumentDate, d.Remark, d.InvoiceRef, dt.DocumentTypeName, pl.ProductLevelCode, pl.ProductLevelName " & _
-                                    "From Document d Inner Join ProductLevel pl On pl.ProductLevelID = d.ShopID " & _
-                                    "Left Join DocumentType dt On dt.DocumentTypeID = d.DocumentTypeID And dt.LangID = 2 And dt.ShopID = 1 " & _
-                                    "Where d.DocumentDate Between @p0 And @p1 And d.ShopID In (" & LinkSql.InList(inventoryList, values) & ") " & _
-                                    "And d.DocumentTypeID In (" & LinkSql.InList(documentTypes, values) & ")"
-                If onlyNotExported Then sql &= " And d.ExportToAPStatus <> " & EXPORT_STATUS_SUCCESS
-                documents = ToDocuments(LinkSql.Query(conn, sql & " Order By d.DocumentDate, d.DocumentNumber", values.ToArray()))
-            Catch ex As Exception
-                result = ex.Message
-                Return False
-            End Try
-            Return True
+            Dim values As New List(Of Object) From {startDate, endDate}
+            Return Search(conn, Function() "Select d.DocumentID, d.ShopID, d.DocumentNumber, d.DocumentDate, d.Remark, d.InvoiceRef, dt.DocumentTypeName, pl.ProductLevelCode, pl.ProductLevelName " & _
+                                           "From Document d Inner Join ProductLevel pl On pl.ProductLevelID = d.ShopID " & _
+                                           "Left Join DocumentType dt On dt.DocumentTypeID = d.DocumentTypeID And dt.LangID = 2 And dt.ShopID = 1 " & _
+                                           "Where d.DocumentDate Between @p0 And @p1 And d.ShopID In (" & LinkSql.InList(inventoryList, values) & ") " & _
+                                           "And d.DocumentTypeID In (" & LinkSql.InList(documentTypes, values) & ")", _
+                          values, "ExportToAPStatus", onlyNotExported, documents, result)
         End Function
 
         ''' <summary>
@@ -92,18 +85,11 @@ Namespace POSInventoryLinkToComanche
         Public Shared Function GL_SearchMonthlyStockDocumentForExportToGL(ByVal dbUtil As CDBUtil, ByVal conn As MySqlConnection, ByVal inventoryList As String, _
                                                                           ByVal fromMonth As Integer, ByVal fromYear As Integer, ByVal toMonth As Integer, ByVal toYear As Integer, _
                                                                           ByVal onlyNotExported As Boolean, ByRef documents As List(Of DocumentToComanche_Data), ByRef result As String) As Boolean
-            Try
-                Dim values As New List(Of Object) From {fromYear * 12 + fromMonth, toYear * 12 + toMonth}
-                Dim sql As String = "Select d.DocumentID, d.ShopID, d.DocumentNumber, d.DocumentDate, d.Remark, '' As InvoiceRef, '' As DocumentTypeName, pl.ProductLevelCode, pl.ProductLevelName " & _
-                                    "From MonthlyStockDocument d Inner Join ProductLevel pl On pl.ProductLevelID = d.ShopID " & _
-                                    "Where d.DocumentYear * 12 + d.DocumentMonth Between @p0 And @p1 And d.ShopID In (" & LinkSql.InList(inventoryList, values) & ")"
-                If onlyNotExported Then sql &= " And d.ExportToGLStatus <> " & EXPORT_STATUS_SUCCESS
-                documents = ToDocuments(LinkSql.Query(conn, sql & " Order By d.DocumentDate, d.DocumentNumber", values.ToArray()))
-            Catch ex As Exception
-                result = ex.Message
-                Return False
-            End Try
-            Return True
+            Dim values As New List(Of Object) From {fromYear * 12 + fromMonth, toYear * 12 + toMonth}
+            Return Search(conn, Function() "Select d.DocumentID, d.ShopID, d.DocumentNumber, d.DocumentDate, d.Remark, '' As InvoiceRef, '' As DocumentTypeName, pl.ProductLevelCode, pl.ProductLevelName " & _
+                                           "From MonthlyStockDocument d Inner Join ProductLevel pl On pl.ProductLevelID = d.ShopID " & _
+                                           "Where d.DocumentYear * 12 + d.DocumentMonth Between @p0 And @p1 And d.ShopID In (" & LinkSql.InList(inventoryList, values) & ")", _
+                          values, "ExportToGLStatus", onlyNotExported, documents, result)
         End Function
 
         ''' <summary>
@@ -139,6 +125,24 @@ Namespace POSInventoryLinkToComanche
                     trans.Commit()
                 End Using
                 LinkSql.Execute(conn, Nothing, "Update MonthlyStockDocument Set ExportToGLStatus = @p0 Where DocumentID = @p1 And ShopID = @p2", EXPORT_STATUS_SUCCESS, documentID, shopID)
+            Catch ex As Exception
+                result = ex.Message
+                Return False
+            End Try
+            Return True
+        End Function
+
+        ''' <summary>
+        ''' Runs a document search built by query, with its values; with onlyNotExported, only the
+        ''' documents whose statusColumn does not mark them exported. A failure's reason goes into
+        ''' result.
+        ''' </summary>
+        Private Shared Function Search(ByVal conn As MySqlConnection, ByVal query As Func(Of String), ByVal values As List(Of Object), ByVal statusColumn As String, _
+                                       ByVal onlyNotExported As Boolean, ByRef documents As List(Of DocumentToComanche_Data), ByRef result As String) As Boolean
+            Try
+                Dim sql As String = query()
+                If onlyNotExported Then sql &= " And d." & statusColumn & " <> " & EXPORT_STATUS_SUCCESS
+                documents = ToDocuments(LinkSql.Query(conn, sql & " Order By d.DocumentDate, d.DocumentNumber", values.ToArray()))
             Catch ex As Exception
                 result = ex.Message
                 Return False

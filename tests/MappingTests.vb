@@ -294,4 +294,21 @@ Public Class MappingTests
             Assert.Equal("5200", reopened.lvwDisplayGLAccountMapping.Items(1).SubItems(3).Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ALinkedShopMapsTheProductGroupsOfItsMasterShop()
+        TestDatabase.Reset()
+        TestDatabase.Execute(TestDatabase.POS_DB, "Insert Into ProductLevel(ProductLevelID, ProductLevelCode, ProductLevelName, IsShop, MasterShop, MasterShopLink) Values " &
+                             "(3, 'S2', 'Branch', 1, 0, 5), (4, 'MS', 'Master', 0, 5, 0);" &
+                             "Insert Into PMSCMC_ShiftMapping(ProductLevelID, ShiftID, ShiftCode, ShiftName) Values (3, 1, 'A', 'All Day');" &
+                             "Insert Into ProductGroup(ProductGroupID, ProductLevelID, ProductGroupCode, ProductGroupName) Values (40, 4, 'G9', 'Master Food'), (30, 3, 'G1', 'Own Food')")
+        Using driver As New DialogDriver, groups As frmListProductGroupMapping = Shown(Of frmListProductGroupMapping)()
+            Assert.Equal({"S2 Branch"}, groups.cboShopName.Items.Cast(Of String))
+            Assert.Equal({"G9:Master Food"}, groups.lvwDisplayProductGroupMapping.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+            Pick(groups.lvwDisplayProductGroupMapping, 0)
+            groups.txtMajor.Text = "MJ9"
+            groups.xcmdUpdateProductGroupSetting.PerformClick()
+        End Using
+        Assert.Equal("3 1 40", String.Join(" ", Rows("Select ProductLevelID, ShiftID, ProductGroupID From PMSCMC_ProductGroupMapping")(0).ItemArray))
+    End Sub
 End Class
