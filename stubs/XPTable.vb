@@ -15,12 +15,10 @@ Namespace XPTable.Events
 
         Public ReadOnly Property Cell As XPTable.Models.Cell
         Public ReadOnly Property Column As Integer
-        Public ReadOnly Property Row As Integer
 
-        Public Sub New(ByVal cell As XPTable.Models.Cell, ByVal column As Integer, ByVal row As Integer)
+        Public Sub New(ByVal cell As XPTable.Models.Cell, ByVal column As Integer)
             Me.Cell = cell
             Me.Column = column
-            Me.Row = row
         End Sub
     End Class
 End Namespace
@@ -206,7 +204,7 @@ Namespace XPTable.Models
                 x += ColumnModel.Columns(c).Width
                 If e.X < x Then
                     If TypeOf ColumnModel.Columns(c) Is ButtonColumn AndAlso c < TableModel.Rows(r).Cells.Count Then
-                        RaiseEvent CellButtonClicked(Me, New XPTable.Events.CellButtonEventArgs(TableModel.Rows(r).Cells(c), c, r))
+                        RaiseEvent CellButtonClicked(Me, New XPTable.Events.CellButtonEventArgs(TableModel.Rows(r).Cells(c), c))
                     End If
                     Return
                 End If
