@@ -29,9 +29,11 @@ Public Class SettingsTests
             Assert.Empty(TestDatabase.Query(TestDatabase.POS_DB, "Select * From PMSCMC_ConfigSetting").Rows)
 
             settings.txtAPIURLAddress.Text = "http://localhost:8080/"
+            settings.txtAPIToken.Text = New String("t"c, 600)
             settings.xcmdSaveSaleDBSetting.PerformClick()
             Assert.Equal(1, Setting("SendSaleToCMCType"))
             Assert.Equal("http://localhost:8080/", Setting("CMCAPIURLAddress"))
+            Assert.Equal(New String("t"c, 600), Setting("CMCAPIToken"))
 
             settings.cboSendSaleToType.SelectedIndex = 0
             FillConnection(settings.txtIPAddress, settings.txtDBName, settings.txtPortNo, settings.txtUserName, settings.txtPassword, "no_such_hotel")
@@ -197,6 +199,7 @@ Public Class SettingsTests
     Public Sub ApiUrlIsEditedFromItsRowAndCancelLeavesItAsItWas()
         TestDatabase.Reset()
         Dim shown As New List(Of String)
+        Dim url As String = "api/v2/sale/" & New String("u"c, 300)
         Using driver As New DialogDriver, settings As frmPMSConfigSetting = ShowSettings()
             settings.cboSendSaleToType.SelectedIndex = 1
             driver.OnDialog(Sub(dialog)
@@ -204,7 +207,7 @@ Public Class SettingsTests
                                 Dim table As XPTable.Models.Table = list.xptDisplayMappingAPIURL
                                 shown.Add(table.TableModel.Rows(0).Cells(1).Text)
                                 driver.OnDialog(Sub(edit)
-                                                    CType(edit, frmAPIURLSetting).txtAPIURL.Text = " api/v2/sale "
+                                                    CType(edit, frmAPIURLSetting).txtAPIURL.Text = " " & url & " "
                                                     CType(edit, frmAPIURLSetting).cmdSubmit.PerformClick()
                                                 End Sub)
                                 ClickCell(table, 0, 3)
@@ -219,7 +222,7 @@ Public Class SettingsTests
                             End Sub)
             settings.xcmdAPIURLSetting.PerformClick()
         End Using
-        Assert.Equal({"Send Sale Transaction", "api/v2/sale", "api/v2/sale"}, shown)
-        Assert.Equal("api/v2/sale", TestDatabase.Query(TestDatabase.POS_DB, "Select CallAPIURL From PMSCMC_APIType Where APIType = 1").Rows(0)(0))
+        Assert.Equal({"Send Sale Transaction", url, url}, shown)
+        Assert.Equal(url, TestDatabase.Query(TestDatabase.POS_DB, "Select CallAPIURL From PMSCMC_APIType Where APIType = 1").Rows(0)(0))
     End Sub
 End Class
