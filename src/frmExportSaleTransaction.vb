@@ -30,6 +30,7 @@ Friend Class frmExportSaleTransaction
         Next
         If cboShopName.Items.Count = 0 Then
             xcmdExportData.Enabled = False
+            xcmdSearchTransaction.Enabled = False
         Else
             xcmdExportData.Enabled = True
             cboShopName.SelectedIndex = 0
@@ -52,7 +53,7 @@ Friend Class frmExportSaleTransaction
         GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, _
         dtSearchResult, lsSelectedRecord, message) Then
             Dim strMessage As String = "Export Data To Comanche Failed : " & message
-            MessageBox.Show(strMessage, "Export Data Failed.", MessageBoxButtons.OK, MessageBoxIcon.Question)
+            MessageBox.Show(strMessage, "Export Data Failed.", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             MessageBox.Show("Export Data To Comanche Success.", "Export Data Success.", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If

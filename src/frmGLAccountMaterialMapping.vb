@@ -227,7 +227,7 @@ Friend Class frmGLAccountMaterialMapping
         Dim KeyAscii As Char = e.KeyChar
 
         If KeyAscii = ChrW(13) Then
-            If txtCostAccountNo.Text <> "" Then
+            If txtInventAccountNo.Text <> "" Then
                 xcmdUpdateGLMapping.Select()
             End If
         End If

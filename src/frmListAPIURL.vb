@@ -50,17 +50,18 @@ Friend Class frmListAPIURL
     End Sub
 
     Private Sub EditMappingAPIURLData(ByVal editIndex As Integer)
-        Dim formAPIURLSetting As New frmAPIURLSetting(CInt(dtAPIURL.Rows(editIndex).Item("APIType")), CStr(dtAPIURL.Rows(editIndex).Item("Description")), CStr(dtAPIURL.Rows(editIndex).Item("CallAPIURL")))
+        Using formAPIURLSetting As New frmAPIURLSetting(CInt(dtAPIURL.Rows(editIndex).Item("APIType")), CStr(dtAPIURL.Rows(editIndex).Item("Description")), CStr(dtAPIURL.Rows(editIndex).Item("CallAPIURL")))
 
-        formAPIURLSetting.ShowDialog()
-        ' A cancelled dialog leaves both dtAPIURL and the list unchanged.
-        If formAPIURLSetting.ClickCancel Then
-            Exit Sub
-        End If
-        dtAPIURL.Rows(editIndex).Item("CallAPIURL") = formAPIURLSetting.APIURL
-        ' Cells(2) is POSITION_APIURL; the same editIndex works for both tables because rows are
-        ' added in dtAPIURL order.
-        xptDisplayMappingAPIURL.TableModel.Rows(editIndex).Cells(2).Text = formAPIURLSetting.APIURL
+            formAPIURLSetting.ShowDialog()
+            ' A cancelled dialog leaves both dtAPIURL and the list unchanged.
+            If formAPIURLSetting.ClickCancel Then
+                Exit Sub
+            End If
+            dtAPIURL.Rows(editIndex).Item("CallAPIURL") = formAPIURLSetting.APIURL
+            ' Cells(2) is POSITION_APIURL; the same editIndex works for both tables because rows are
+            ' added in dtAPIURL order.
+            xptDisplayMappingAPIURL.TableModel.Rows(editIndex).Cells(2).Text = formAPIURLSetting.APIURL
+        End Using
     End Sub
 
     Private Sub xptDisplayMappingAPIURL_CellButtonClicked(ByVal sender As Object, ByVal e As XPTable.Events.CellButtonEventArgs) Handles xptDisplayMappingAPIURL.CellButtonClicked

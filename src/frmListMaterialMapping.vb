@@ -34,8 +34,9 @@ Friend Class frmListMaterialMapping
         ClearDataMaterialGroupInTextBox()
         RefreshMaterialGroupMappingData()
 
-        xcmdUpdateMaterialGroupSetting.Enabled = True
-        xcmdUpdateMaterialDeptSetting.Enabled = True
+        ' Each update button stays disabled until there is a row for it to update.
+        xcmdUpdateMaterialGroupSetting.Enabled = cboMaterialGroupName.Items.Count > 0
+        xcmdUpdateMaterialDeptSetting.Enabled = selIndexInDataTable <> -1
 
     End Sub
 

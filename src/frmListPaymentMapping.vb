@@ -376,10 +376,11 @@ Friend Class frmListPaymentMapping
     Private Sub xcmdSetMultiplePayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcmdSetMultiplePayment.Click
         ' The dialog gets the whole cached table and the typed values. It reads the free-text tran
         ' code, not the combo.
-        Dim frmSetMultiplePayment As New frmMultiplePaymentMappingSetting(dtPaymentMapping, Trim(txtDummyRoom.Text), Trim(txtTranCode.Text))
-        frmSetMultiplePayment.ShowDialog()
-        ' On cancel, nothing is reloaded and the current selection stays.
-        If frmSetMultiplePayment.ClickCancel = True Then Exit Sub
+        Using frmSetMultiplePayment As New frmMultiplePaymentMappingSetting(dtPaymentMapping, Trim(txtDummyRoom.Text), Trim(txtTranCode.Text))
+            frmSetMultiplePayment.ShowDialog()
+            ' On cancel, nothing is reloaded and the current selection stays.
+            If frmSetMultiplePayment.ClickCancel = True Then Exit Sub
+        End Using
 
         ' After a bulk change, the list is reloaded from the database because the cached rows are
         ' stale.

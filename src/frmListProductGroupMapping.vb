@@ -122,9 +122,12 @@ Friend Class frmListProductGroupMapping
             ' match the dtShiftData rows.
             cboShiftName.Items.Add(dtShiftData.Rows(i).Item("ShiftCode") & ":" & dtShiftData.Rows(i).Item("ShiftName"))
         Next
-        ' With no shifts, no shift is selected, so no product group refresh runs for this shop.
+        ' With no shifts, no shift is selected, so the previous shop's product groups are cleared.
         If cboShiftName.Items.Count > 0 Then
             cboShiftName.SelectedIndex = 0
+        Else
+            lvwDisplayProductGroupMapping.Items.Clear()
+            ClearDataProductGroupInTextBox()
         End If
     End Sub
 

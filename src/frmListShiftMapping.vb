@@ -264,9 +264,10 @@ Friend Class frmListShiftMapping
         checkEndTime = New Date(Now.Year, Now.Month, Now.Day, cboEndHour.SelectedIndex - 1, cboEndMinute.SelectedIndex - 1, 0)
 
         ' The row whose ProductLevelID and ShiftID match the shift being edited is skipped so it
-        ' is not checked against itself. A new shift uses 0 and 0 here.
+        ' is not checked against itself. A new shift uses 0 and 0 here. A row without a start or
+        ' end time has no range and is skipped too.
         For i = 0 To dtShiftMapping.Rows.Count - 1
-            If Not (shopProductLevelID = dtShiftMapping.Rows(i).Item("ProductLevelID") And shiftID = dtShiftMapping.Rows(i).Item("ShiftID")) Then
+            If Not (shopProductLevelID = dtShiftMapping.Rows(i).Item("ProductLevelID") And shiftID = dtShiftMapping.Rows(i).Item("ShiftID")) And Not IsDBNull(dtShiftMapping.Rows(i).Item("StartTime")) And Not IsDBNull(dtShiftMapping.Rows(i).Item("EndTime")) Then
                 rowStartTime = dtShiftMapping.Rows(i).Item("StartTime")
                 rowEndTime = dtShiftMapping.Rows(i).Item("EndTime")
                 ' A start that equals another shift's end is allowed, so back-to-back shifts pass:
@@ -279,6 +280,11 @@ Friend Class frmListShiftMapping
                 ElseIf pRoMiSeUtil.pRoMiSeUtil.IsTimeBetween(checkEndTime, rowStartTime, rowEndTime) And (Not (checkEndTime.Hour = rowStartTime.Hour And checkEndTime.Minute = rowStartTime.Minute)) Then
                     MessageBox.Show("เวลาสิ้นสุดอยู๋ในช่วงเวลาที่มีอยู่แล้ว กรุณาเลือกเวลาสิ้นสุดใหม่ด้วย", "Invalid Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     cboEndHour.Select()
+                    Return False
+                ElseIf pRoMiSeUtil.pRoMiSeUtil.IsTimeBetween(rowStartTime, checkStartTime, checkEndTime) And (Not (rowStartTime.Hour = checkEndTime.Hour And rowStartTime.Minute = checkEndTime.Minute)) Then
+                    ' Neither end lies in the saved shift, but the new range holds it.
+                    MessageBox.Show("ช่วงเวลานี้ครอบคลุมช่วงเวลาที่มีอยู่แล้ว กรุณาเลือกเวลาใหม่ด้วย", "Invalid Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    cboStartHour.Select()
                     Return False
                 End If
             End If

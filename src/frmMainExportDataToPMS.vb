@@ -171,7 +171,9 @@ Public Class frmMainExportDataToPMS
     Private Sub xcmdSyncVendor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcmdSyncVendor.Click
         Dim ErrText As String = ""
         ' Uses the shared connection set by the last successful connect.
-        Vendor_SyncDataFromComancheDBToPOSDB(DefaultDBUtil, DefaultConn, 1, ErrText)
+        If Vendor_SyncDataFromComancheDBToPOSDB(DefaultDBUtil, DefaultConn, 1, ErrText) = False Then
+            MessageBox.Show("Error when Sync Vendor : " & ErrText, "Error !!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub xcmdPMSInventoryStoreMapping_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcmdPMSInventoryStoreMapping.Click

@@ -278,6 +278,8 @@ Friend Class frmPMSConfigSetting
             MessageBox.Show("Can not establish database connection to Comanche database :" & ex.ToString, "Can not Establish connection", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
+        ' The connection only tested the settings.
+        comancheConn.Dispose()
 
         Return True
     End Function

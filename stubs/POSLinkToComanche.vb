@@ -81,7 +81,7 @@ Namespace POSLinkToComanche
                 Throw New InvalidOperationException("Shop " & CStr(receipt("ProductLevelCode")) & " has no outlet code.")
             End If
             Dim saleTime As Date = CDate(receipt(If(CInt(setting("UseTimeForMappingShift")) = USETIMEFORMAPPINGSHIFT_OPENTIME, "OpenTime", "PaidTime")))
-            Dim shifts As DataTable = LinkSql.Query(conn, "Select ShiftCode, TranCode, StartTime, EndTime From PMSCMC_ShiftMapping Where ProductLevelID = @p0 And Deleted = 0 Order By StartTime", receipt("ProductLevelID"))
+            Dim shifts As DataTable = LinkSql.Query(conn, "Select ShiftCode, TranCode, StartTime, EndTime From PMSCMC_ShiftMapping Where ProductLevelID = @p0 And Deleted = 0 And StartTime Is Not Null And EndTime Is Not Null Order By StartTime", receipt("ProductLevelID"))
             Dim shift As DataRow = shifts.Rows.Cast(Of DataRow).FirstOrDefault(Function(s) pRoMiSeUtil.IsTimeBetween(saleTime, CDate(s("StartTime")), CDate(s("EndTime"))))
             If shift Is Nothing Then Throw New InvalidOperationException("No shift of shop " & CStr(receipt("ProductLevelCode")) & " holds receipt " & receiptNo & " at " & saleTime.ToString("HH:mm") & ".")
             Return New SaleData With {.OutletCode = CStr(outlet.Rows(0)("OutletCode")), .ShiftCode = Convert.ToString(shift("ShiftCode")), .TranCode = Convert.ToString(shift("TranCode")), _

@@ -105,6 +105,9 @@ Public Class ExportTests
             main.Show()
             main.xcmdSyncVendor.PerformClick()
             Assert.Empty(driver.Messages)
+            TestDatabase.Execute("", "DROP DATABASE " & AP_DB)
+            main.xcmdSyncVendor.PerformClick()
+            Assert.Contains("Error", driver.Messages.Single())
         End Using
         Assert.Equal({"1 V001 Fresh Farm Co.", "1 V002 Sea Food"}, Joined(TestDatabase.POS_DB, "Select ShopID, VendorCode, VendorName From Vendors Order By VendorCode"))
     End Sub

@@ -49,6 +49,14 @@ Public Class MappingTests
             SetTimes(shifts, 16, 0, 20, 0)
             shifts.xcmdUpdateShift.PerformClick()
             Assert.Equal(2, shifts.lvwDisplayShiftMapping.Items.Count)
+            shifts.xcmdAddNewShift.PerformClick()
+            shifts.txtShiftCode.Text = "L"
+            shifts.txtShiftName.Text = "Long"
+            SetTimes(shifts, 7, 0, 21, 0)
+            shifts.cboTranCode.SelectedIndex = 1
+            shifts.xcmdUpdateShift.PerformClick()
+            Assert.Equal(3, driver.Messages.Count)
+            Assert.Equal(2, shifts.lvwDisplayShiftMapping.Items.Count)
 
             Pick(shifts.lvwDisplayShiftMapping, 1)
             Assert.Equal("E", shifts.txtShiftCode.Text)
@@ -69,6 +77,7 @@ Public Class MappingTests
         Assert.Equal("OUT1", Rows("Select OutletCode From PMSCMC_OutletMapping Where ProductLevelID = 2")(0)(0))
 
         GlobalVariable.DefaultConnCMC = Nothing
+        TestDatabase.Execute(TestDatabase.POS_DB, "Insert Into PMSCMC_ShiftMapping(ProductLevelID, ShiftID, ShiftCode, ShiftName) Values (2, 9, 'U', 'Unset')")
         Using driver As New DialogDriver, typed As frmListShiftMapping = Shown(Of frmListShiftMapping)()
             Assert.True(typed.txtTranCode.Visible)
             Assert.Equal("OUT1", typed.txtOutletCode.Text)
@@ -87,7 +96,7 @@ Public Class MappingTests
     <Fact>
     Public Sub ProductGroupAndDeptCodesAreSavedPerShiftAndTheGroupShowsItsMinorSetting()
         TestDatabase.Reset()
-        TestDatabase.Execute(TestDatabase.POS_DB, "Insert Into ProductLevel(ProductLevelID, ProductLevelCode, ProductLevelName, IsShop) Values (2, 'S1', 'Shop One', 1);" &
+        TestDatabase.Execute(TestDatabase.POS_DB, "Insert Into ProductLevel(ProductLevelID, ProductLevelCode, ProductLevelName, IsShop) Values (2, 'S1', 'Shop One', 1), (3, 'S2', 'Shop Two', 1);" &
                              "Insert Into PMSCMC_ShiftMapping(ProductLevelID, ShiftID, ShiftCode, ShiftName) Values (2, 1, 'M', 'Morning');" &
                              "Insert Into ProductGroup(ProductGroupID, ProductLevelID, ProductGroupCode, ProductGroupName) Values (10, 2, 'G1', 'Food'), (11, 2, 'G2', 'Drink');" &
                              "Insert Into ProductDept(ProductDeptID, ProductGroupID, ProductDeptCode, ProductDeptName) Values (100, 10, 'D1', 'Rice'), (101, 10, 'D2', 'Soup')")
@@ -119,6 +128,11 @@ Public Class MappingTests
             groups.xcmdProductDeptSetting.PerformClick()
             Assert.Contains("minor code", driver.Messages.Single())
             Assert.Equal("Yes", groups.lvwDisplayProductGroupMapping.Items(0).SubItems(8).Text)
+
+            Pick(groups.lvwDisplayProductGroupMapping, 1)
+            groups.cboShopName.SelectedIndex = 1
+            Assert.Equal(0, groups.lvwDisplayProductGroupMapping.Items.Count)
+            Assert.False(groups.xcmdUpdateProductGroupSetting.Enabled)
         End Using
         Assert.Equal({"D1:Rice", "D2:Soup"}, deptNames)
         Assert.Equal("MJ1 T10 4000", String.Join(" ", Rows("Select Major, TranCode, TotalPrice_AccountCode From PMSCMC_ProductGroupMapping Where ProductLevelID = 2 And ShiftID = 1 And ProductGroupID = 10")(0).ItemArray))
@@ -202,6 +216,8 @@ Public Class MappingTests
         TestDatabase.Execute(TestDatabase.POS_DB, "Insert Into MaterialGroup(MaterialGroupID, MaterialGroupCode, MaterialGroupName) Values (1, 'MG1', 'Meat'), (2, 'MG2', 'Vegetable');" &
                              "Insert Into MaterialDept(MaterialDeptID, MaterialGroupID, MaterialDeptCode, MaterialDeptName) Values (11, 1, 'MD1', 'Beef'), (12, 1, 'MD2', 'Pork')")
         Using driver As New DialogDriver, materials As frmListMaterialMapping = Shown(Of frmListMaterialMapping)()
+            materials.txtMaterialDeptMinorCode.Text = "MN0"
+            materials.xcmdUpdateMaterialDeptSetting.PerformClick()
             driver.OnDialog(Sub(dialog)
                                 Dim main As frmMaterialMainMapping = CType(dialog, frmMaterialMainMapping)
                                 For Each code As String In {"A", "B", "A", "C"}
@@ -242,6 +258,14 @@ Public Class MappingTests
         Assert.Equal({"1 A 0", "2 B 0", "3 C 1"}, Rows("Select MaterialMainID, MainCode, Deleted From PMSCMC_Inv_MaterialMainMapping Order By MaterialMainID").Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
         Assert.Equal({"1 2 MJ1"}, Rows("Select MaterialGroupID, MainID, MajorCode From PMSCMC_Inv_MaterialGroupMapping").Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
         Assert.Equal({"11 MN1", "12 MN2"}, Rows("Select MaterialDeptID, MinorCode From PMSCMC_Inv_MaterialDeptMapping Order By MaterialDeptID").Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+
+        TestDatabase.Execute(TestDatabase.POS_DB, "Delete From MaterialGroup")
+        Using driver As New DialogDriver, noGroups As frmListMaterialMapping = Shown(Of frmListMaterialMapping)()
+            noGroups.cboMainCode.SelectedIndex = 1
+            noGroups.txtMajorCode.Text = "MJ2"
+            noGroups.xcmdUpdateMaterialGroupSetting.PerformClick()
+            Assert.Empty(driver.Messages)
+        End Using
     End Sub
 
     <Fact>
@@ -254,17 +278,17 @@ Public Class MappingTests
             inventories.xcmdUpdateInventorySetting.PerformClick()
             Assert.Contains("Store Code", driver.Messages.Last())
             inventories.txtInventoryCode.Text = "ST02"
-            inventories.cboAPExportGRPType.SelectedIndex = 1
+            inventories.cboAPExportGRPType.SelectedIndex = 2
             inventories.cboGLExportType.SelectedIndex = 2
             inventories.xcmdUpdateInventorySetting.PerformClick()
             Assert.Contains("Success", driver.Messages.Last())
         End Using
-        Assert.Equal("ST02 2 3", String.Join(" ", Rows("Select StoreCode, AP_ExportGRPType, GL_ExportType From PMSCMC_Inv_InventoryMapping Where ProductLevelID = 6")(0).ItemArray))
+        Assert.Equal("ST02 3 3", String.Join(" ", Rows("Select StoreCode, AP_ExportGRPType, GL_ExportType From PMSCMC_Inv_InventoryMapping Where ProductLevelID = 6")(0).ItemArray))
 
         Using driver As New DialogDriver, reopened As frmInventoryStoreMaterialMapping = Shown(Of frmInventoryStoreMaterialMapping)()
             reopened.cboShopName.SelectedIndex = 1
             Assert.Equal("ST02", reopened.txtInventoryCode.Text)
-            Assert.Equal(1, reopened.cboAPExportGRPType.SelectedIndex)
+            Assert.Equal(2, reopened.cboAPExportGRPType.SelectedIndex)
             Assert.Equal(2, reopened.cboGLExportType.SelectedIndex)
         End Using
     End Sub
