@@ -64,7 +64,7 @@ Friend Class frmExportSaleTransaction
     End Sub
 
     Private Sub xcmdSearchTransaction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcmdSearchTransaction.Click
-        Dim strStartDateForMySQL, strEndDateForMySQL, txtProductLevelCode, strSaleDate, strSaleNo As String
+        Dim strStartDateForMySQL, strEndDateForMySQL, strShopName, strSaleDate, strSaleNo As String
 
         ' If the start date is after the end date, the two are swapped so the search still covers
         ' the range between them.
@@ -87,7 +87,7 @@ Friend Class frmExportSaleTransaction
         lvwExportSaleData.Items.Clear()
 
         For i As Integer = 0 To dtSearchResult.Rows.Count - 1
-            txtProductLevelCode = dtSearchResult.Rows(i)("ProductLevelCode") & " - " & dtSearchResult.Rows(i)("ProductLevelName")
+            strShopName = dtSearchResult.Rows(i)("ProductLevelCode") & " - " & dtSearchResult.Rows(i)("ProductLevelName")
             strSaleDate = Format(dtSearchResult.Rows(i)("SaleDate"), "dd/MM/yyyy")
             ' A null header is replaced with an empty string so CStr does not fail; the change is
             ' written into dtSearchResult, which is later passed to the export.
@@ -98,7 +98,7 @@ Friend Class frmExportSaleTransaction
             CInt(dtSearchResult.Rows(i)("ReceiptYear")), CInt(dtSearchResult.Rows(i)("ReceiptMonth")), _
             CStr(dtSearchResult.Rows(i)("ReceiptID")))
 
-            InsertDataToListview(txtProductLevelCode, strSaleDate, strSaleNo, _
+            InsertDataToListview(strShopName, strSaleDate, strSaleNo, _
             Format(dtSearchResult.Rows(i)("ReceiptPayPrice"), "#,##0.00"))
         Next
         ' New items start unticked, so Select All is cleared to match them.

@@ -4,7 +4,7 @@ Imports POSLinkToComanche.ExportDataSQL
 
 Friend Class frmListProductDeptMapping
     Private _selectProductLevelID As Integer
-    Private _selectShfitID As Integer
+    Private _selectShiftID As Integer
     Private _selectProductGroupID As Integer
     Private _selectProductGroupCode As String
     Private _selectProductGroupName As String
@@ -42,7 +42,7 @@ Friend Class frmListProductDeptMapping
         ' Add any initialization after the InitializeComponent() call.
 
         _selectProductLevelID = shopID
-        _selectShfitID = shiftID
+        _selectShiftID = shiftID
         _selectProductGroupID = groupID
         _selectProductGroupCode = groupCode
         _selectProductGroupName = groupName
@@ -107,7 +107,7 @@ Friend Class frmListProductDeptMapping
         Call ClearDataProductDeptInTextBox()
 
         'Get product dept mapping data by shopID, shiftID, groupID
-        dtProductDeptMapping = ExportDataSQL.ListPMSCMCProductDeptMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, _selectProductLevelID, _selectShfitID, _selectProductGroupID)
+        dtProductDeptMapping = ExportDataSQL.ListPMSCMCProductDeptMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, _selectProductLevelID, _selectShiftID, _selectProductGroupID)
 
         'Display data to listview
         lvwDisplayProductDeptMapping.Items.Clear()
@@ -244,11 +244,11 @@ Friend Class frmListProductDeptMapping
         ' previous mapping rather than leaving the department with none.
         Try
             'Delete Command
-            Call ExportDataSQL.DeletePMSCMCProductDeptMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, theSQLTransaction, _selectProductLevelID, _selectShfitID, productDeptID)
+            Call ExportDataSQL.DeletePMSCMCProductDeptMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, theSQLTransaction, _selectProductLevelID, _selectShiftID, productDeptID)
 
             'Insert Command
             If tempMinor <> "" Then
-                Call ExportDataSQL.AddUpdatePMSCMCProductDeptMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, theSQLTransaction, _selectProductLevelID, _selectShfitID, productDeptID, tempMinor, tempMinorName, strTotalPriceAccCode, strDiscountPriceAccCode, strVATAccCode, strServiceChargeAccCode, updateDateTime)
+                Call ExportDataSQL.AddUpdatePMSCMCProductDeptMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, theSQLTransaction, _selectProductLevelID, _selectShiftID, productDeptID, tempMinor, tempMinorName, strTotalPriceAccCode, strDiscountPriceAccCode, strVATAccCode, strServiceChargeAccCode, updateDateTime)
             End If
 
             theSQLTransaction.Commit()

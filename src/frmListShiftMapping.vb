@@ -7,7 +7,7 @@ Friend Class frmListShiftMapping
     ''' </summary>
     Private Const POSITION_SHIFTCODE As Integer = 1
     Private Const POSITION_SHIFTNAME As Integer = 2
-    Private Const POSITION_STARTIME As Integer = 3
+    Private Const POSITION_STARTTIME As Integer = 3
     Private Const POSITION_ENDTIME As Integer = 4
     Private dtShopData As DataTable
     Private dtShiftMapping As DataTable

@@ -350,11 +350,11 @@ Friend Class frmPMSConfigSetting
     Private Sub xcmdAPSetExportDocument_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcmdAPSetExportDocument.Click
         ' The current value is passed in so the dialog opens on the existing selection. The text
         ' box is read-only, so this dialog is the only way to change the value on screen.
-        Dim frmSetExportDocuemnt As New frmSetExportDocument(txtAPExportDocumentType.Text, frmSetExportDocument.SetExportDocumentFor.ForAP)
-        frmSetExportDocuemnt.ShowDialog()
+        Dim formSetExportDocument As New frmSetExportDocument(txtAPExportDocumentType.Text, frmSetExportDocument.SetExportDocumentFor.ForAP)
+        formSetExportDocument.ShowDialog()
         ' Cancelling leaves the current document type unchanged.
-        If frmSetExportDocuemnt.ClickCancel = True Then Exit Sub
-        txtAPExportDocumentType.Text = frmSetExportDocuemnt.SelectDocumentType
+        If formSetExportDocument.ClickCancel = True Then Exit Sub
+        txtAPExportDocumentType.Text = formSetExportDocument.SelectDocumentType
     End Sub
 
     Private Sub xcmdSaveAPDBSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcmdSaveAPDBSetting.Click

@@ -18,10 +18,10 @@ Friend Class frmSetExportUsageStockToTextFile
     End Sub
 
     Private Sub frmSetExportUsageStockToTextFile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        InitailExportUsageConfigAndLoadShopInCombo()
+        InitialExportUsageConfigAndLoadShopInCombo()
     End Sub
 
-    Private Sub InitailExportUsageConfigAndLoadShopInCombo()
+    Private Sub InitialExportUsageConfigAndLoadShopInCombo()
         Dim dtExportUsageConfig As DataTable = ExportDataSQL.GetPMSCMCSetting(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn)
         ' With no config row, the form shows export off, a "|" delimiter and an empty folder.
         If dtExportUsageConfig.Rows.Count = 0 Then
