@@ -33,15 +33,15 @@ Module ExportPMSMainModule
     Friend Sub UpdateSettingValueIntoXMLOrGetDataFromXML(ByVal bolUpdateToXML As Boolean)
         Dim xml As New Xml
         With xml
-            .Name = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "ExportDataToERPConfig.xml"
+            .Name = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & XML_CONFIGFILE
             If bolUpdateToXML Then
-                .SetValue("DatabaseSetting", "DBIPAddress", GlobalVariable.DefaultIPAddress)
-                .SetValue("DatabaseSetting", "DBName", GlobalVariable.DefaultDBName)
+                .SetValue(XML_DATABASESETTINGNODENAME, "DBIPAddress", GlobalVariable.DefaultIPAddress)
+                .SetValue(XML_DATABASESETTINGNODENAME, "DBName", GlobalVariable.DefaultDBName)
             Else
                 ' Trimming makes a whitespace-only entry count as blank, so it still gets the
                 ' default.
-                GlobalVariable.DefaultIPAddress = Trim(.GetValue("DatabaseSetting", "DBIPAddress", ""))
-                GlobalVariable.DefaultDBName = Trim(.GetValue("DatabaseSetting", "DBName", ""))
+                GlobalVariable.DefaultIPAddress = Trim(.GetValue(XML_DATABASESETTINGNODENAME, "DBIPAddress", ""))
+                GlobalVariable.DefaultDBName = Trim(.GetValue(XML_DATABASESETTINGNODENAME, "DBName", ""))
                 If GlobalVariable.DefaultIPAddress = "" Then GlobalVariable.DefaultIPAddress = "localhost"
                 If GlobalVariable.DefaultDBName = "" Then GlobalVariable.DefaultDBName = "pRoMiSe6"
             End If

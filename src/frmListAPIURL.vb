@@ -58,9 +58,8 @@ Friend Class frmListAPIURL
                 Exit Sub
             End If
             dtAPIURL.Rows(editIndex).Item("CallAPIURL") = formAPIURLSetting.APIURL
-            ' Cells(2) is POSITION_APIURL; the same editIndex works for both tables because rows are
-            ' added in dtAPIURL order.
-            xptDisplayMappingAPIURL.TableModel.Rows(editIndex).Cells(2).Text = formAPIURLSetting.APIURL
+            ' The same editIndex works for both tables because rows are added in dtAPIURL order.
+            xptDisplayMappingAPIURL.TableModel.Rows(editIndex).Cells(POSITION_APIURL).Text = formAPIURLSetting.APIURL
         End Using
     End Sub
 

@@ -77,7 +77,7 @@ Friend Class frmListPaymentMapping
         cboChargeToRoomType.Items.Add("Charge To Room")
         cboChargeToRoomType.Items.Add("Search from AR")
         cboChargeToRoomType.Items.Add("Normal Payment, Send as Charge To Room")
-        cboChargeToRoomType.SelectedIndex = 0
+        cboChargeToRoomType.SelectedIndex = CTR_NONE
 
         Dim dtPMSCMCSetting As DataTable
         dtPMSCMCSetting = ExportDataSQL.GetPMSCMCSetting(DefaultDBUtil, DefaultConn)
@@ -134,7 +134,7 @@ Friend Class frmListPaymentMapping
             cboTranCode.SelectedIndex = 0
         End If
         txtDummyRoom.Text = ""
-        cboChargeToRoomType.SelectedIndex = 0
+        cboChargeToRoomType.SelectedIndex = CTR_NONE
         txtARAccountCode.Text = ""
         txtARMSTArNo.Text = ""
         chkIsExportToAR.Checked = False
@@ -170,7 +170,7 @@ Friend Class frmListPaymentMapping
         'Check ChargeToRoom Selection
         Select Case cboChargeToRoomType.SelectedIndex
 
-            Case 0
+            Case CTR_NONE
                 '='Not Charge To Room Type
                 If dtTranCode.Rows.Count > 0 Then
                     If cboTranCode.SelectedIndex = 0 Then
@@ -239,8 +239,8 @@ Friend Class frmListPaymentMapping
 
         ' The list and the cached table change only after a successful commit. A rollback leaves
         ' the screen showing what is still stored.
-        lvwDisplayPaymentMapping.Items(selIndexInDataTable).SubItems(2).Text = txtDummyRoom.Text
-        lvwDisplayPaymentMapping.Items(selIndexInDataTable).SubItems(3).Text = tmpTranCode
+        lvwDisplayPaymentMapping.Items(selIndexInDataTable).SubItems(POSITION_DUMMYROOM).Text = txtDummyRoom.Text
+        lvwDisplayPaymentMapping.Items(selIndexInDataTable).SubItems(POSITION_TRANCODE).Text = tmpTranCode
 
         dtPaymentMapping.Rows(selIndexInDataTable).Item("DummyRoom") = txtDummyRoom.Text
         dtPaymentMapping.Rows(selIndexInDataTable).Item("TranCode") = tmpTranCode
@@ -353,7 +353,7 @@ Friend Class frmListPaymentMapping
 
             ' A stored mode beyond the combo's four items is shown as None.
             If dtPaymentMapping.Rows(selIndexInDataTable).Item("IsChargeToRoom") >= cboChargeToRoomType.Items.Count Then
-                cboChargeToRoomType.SelectedIndex = 0
+                cboChargeToRoomType.SelectedIndex = CTR_NONE
             Else
                 cboChargeToRoomType.SelectedIndex = dtPaymentMapping.Rows(selIndexInDataTable).Item("IsChargeToRoom")
             End If

@@ -272,12 +272,12 @@ Friend Class frmListProductGroupMapping
 
         ' The list row and the cached table row are updated only after the commit. This avoids
         ' reloading every row, and MajorName is kept in the table though no list column shows it.
-        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(2).Text = major
-        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(3).Text = tranCode
-        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(4).Text = totalPriceAccCode
-        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(5).Text = discountPriceAccCode
-        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(6).Text = vatAccCode
-        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(7).Text = serviceChargeAccCode
+        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_MAJOR).Text = major
+        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_TRANCODE).Text = tranCode
+        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_TOTALPRICEACCOUNTCODE).Text = totalPriceAccCode
+        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_DISCOUNTPRICEACCOUNTCODE).Text = discountPriceAccCode
+        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_VATACCOUNTCODE).Text = vatAccCode
+        lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_SERVICECHARGEACCOUNTCODE).Text = serviceChargeAccCode
 
         dtProductGroupMapping.Rows(selIndexInDataTable).Item("Major") = major
         dtProductGroupMapping.Rows(selIndexInDataTable).Item("MajorName") = majorName
@@ -300,9 +300,9 @@ Friend Class frmListProductGroupMapping
         ' After the modal dialog closes, only the "Has Minor Setting" column is refreshed from its
         ' count. The rest of the list is not reloaded.
         If frmDept.NoOfProductDeptSetting > 0 Then
-            lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(8).Text = "Yes"
+            lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_HASDEPTSETTING).Text = "Yes"
         Else
-            lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(8).Text = "No"
+            lvwDisplayProductGroupMapping.Items(selIndexInDataTable).SubItems(POSITION_HASDEPTSETTING).Text = "No"
         End If
     End Sub
 End Class

@@ -55,17 +55,17 @@ Public Class frmMainExportDataToPMS
 
     Private Sub ReadIPAndDBNameFromXMLFile()
         Dim objXml As New AMS.Profile.Xml
-        objXml.Name = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "ExportDataToERPConfig.xml"
+        objXml.Name = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & XML_CONFIGFILE
 
         ' A failed read is treated the same as a missing key.
         Try
-            DefaultIPAddress = Trim(objXml.GetValue("DatabaseSetting", "DBIPAddress", ""))
+            DefaultIPAddress = Trim(objXml.GetValue(XML_DATABASESETTINGNODENAME, "DBIPAddress", ""))
         Catch ex As Exception
             DefaultIPAddress = ""
         End Try
 
         Try
-            DefaultDBName = Trim(objXml.GetValue("DatabaseSetting", "DBName", ""))
+            DefaultDBName = Trim(objXml.GetValue(XML_DATABASESETTINGNODENAME, "DBName", ""))
         Catch ex As Exception
             DefaultDBName = ""
         End Try
@@ -104,10 +104,10 @@ Public Class frmMainExportDataToPMS
             DefaultConn = DefaultDBUtil.EstablishConnection(DefaultIPAddress, DefaultDBName)
 
             Dim myXML As New AMS.Profile.Xml
-            Dim filename As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "ExportDataToERPConfig.xml"
+            Dim filename As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & XML_CONFIGFILE
             myXML.Name = filename
-            myXML.SetValue("DatabaseSetting", "DBIPAddress", DefaultIPAddress)
-            myXML.SetValue("DatabaseSetting", "DBName", DefaultDBName)
+            myXML.SetValue(XML_DATABASESETTINGNODENAME, "DBIPAddress", DefaultIPAddress)
+            myXML.SetValue(XML_DATABASESETTINGNODENAME, "DBName", DefaultDBName)
             ' Runs after the settings are saved. If it throws, the function still returns False,
             ' but the file already holds the new values.
             Call TryToConnectToCMCDatabase()

@@ -24,7 +24,7 @@ Partial Class frmMultiplePaymentMappingSetting
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        BackColor = System.Drawing.Color.FromArgb(CType(230, Byte), CType(230, Byte), CType(250, Byte))
+        BackColor = Color.Lavender
 
 
         ' Add any initialization after the InitializeComponent() call.

@@ -57,7 +57,7 @@ Friend Class frmPMSConfigSetting
         ' Changing the index from -1 to 0 raises SelectedIndexChanged, which shows the database
         ' group and hides the API group and the API URL button. A saved row can override this
         ' below.
-        cboSendSaleToType.SelectedIndex = 0
+        cboSendSaleToType.SelectedIndex = SENDSALETYPE_DIRECTTODB
 
         Dim dt As DataTable = ExportDataSQL.GetPMSCMCSetting(DefaultDBUtil, DefaultConn)
         If dt.Rows.Count = 0 Then
@@ -100,7 +100,7 @@ Friend Class frmPMSConfigSetting
             txtDateFormat.Text = "d/M/yyyy"
             txtTimeFormat.Text = "HH:mm:ss"
 
-            cboUseTimeForShift.SelectedIndex = 0
+            cboUseTimeForShift.SelectedIndex = USETIMEFORMAPPINGSHIFT_PAIDTIME
 
             chkSendVoidTransaction.Checked = False
             ' With no saved row, void sending starts off and the hotel date check starts on.
@@ -146,14 +146,14 @@ Friend Class frmPMSConfigSetting
             If dt.Rows(0)("SendSaleToCMCType") = SENDSALETYPE_DIRECTTODB Then
                 ' Only SENDSALETYPE_DIRECTTODB selects the database group. Any other stored value
                 ' is treated as API mode.
-                cboSendSaleToType.SelectedIndex = 0
+                cboSendSaleToType.SelectedIndex = SENDSALETYPE_DIRECTTODB
                 grbSaleDirectToDatabase.Visible = True
                 grbSaleToAPI.Visible = False
             Else
                 ' Moving to index 1 also raises SelectedIndexChanged, which shows the API URL
                 ' button. The two Visible lines here keep the groups right even when the index
                 ' does not change.
-                cboSendSaleToType.SelectedIndex = 1
+                cboSendSaleToType.SelectedIndex = SENDSALETYPE_TOAPI
                 grbSaleDirectToDatabase.Visible = False
                 grbSaleToAPI.Visible = True
             End If
@@ -201,7 +201,7 @@ Friend Class frmPMSConfigSetting
             ' A stored value of 2 or more has no matching item, so the combo falls back to index 0
             ' (Paid Time) instead of throwing.
             If dt.Rows(0)("UseTimeForMappingShift") >= cboUseTimeForShift.Items.Count Then
-                cboUseTimeForShift.SelectedIndex = 0
+                cboUseTimeForShift.SelectedIndex = USETIMEFORMAPPINGSHIFT_PAIDTIME
             Else
                 cboUseTimeForShift.SelectedIndex = CInt(dt.Rows(0)("UseTimeForMappingShift"))
             End If
@@ -290,7 +290,7 @@ Friend Class frmPMSConfigSetting
         ' In direct-to-database mode the connection must open before anything is saved. In API
         ' mode only the URL is required: token and application ID may be blank, and the database
         ' fields are saved as they are without a check.
-        If cboSendSaleToType.SelectedIndex = 0 Then
+        If cboSendSaleToType.SelectedIndex = SENDSALETYPE_DIRECTTODB Then
             If CheckValidForSaveDBSetting(txtIPAddress, txtDBName, txtPortNo, txtUserName, txtPassword) = False Then
                 Exit Sub
             End If
@@ -302,10 +302,10 @@ Friend Class frmPMSConfigSetting
             End If
         End If
 
-        If cboSendSaleToType.SelectedIndex = 0 Then
-            sendSaleToType = 0
+        If cboSendSaleToType.SelectedIndex = SENDSALETYPE_DIRECTTODB Then
+            sendSaleToType = SENDSALETYPE_DIRECTTODB
         Else
-            sendSaleToType = 1
+            sendSaleToType = SENDSALETYPE_TOAPI
         End If
 
         Dim useVoidTransactionFlag As Integer
@@ -470,7 +470,7 @@ Friend Class frmPMSConfigSetting
     ''' visible.
     ''' </summary>
     Private Sub cboSendSaleToType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSendSaleToType.SelectedIndexChanged
-        If cboSendSaleToType.SelectedIndex = 0 Then
+        If cboSendSaleToType.SelectedIndex = SENDSALETYPE_DIRECTTODB Then
             grbSaleDirectToDatabase.Visible = True
             grbSaleToAPI.Visible = False
 
