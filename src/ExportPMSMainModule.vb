@@ -9,7 +9,6 @@ Module ExportPMSMainModule
     <STAThread()>
     Sub main()
         Dim exportProgramType As ExportERPProgramType = ExportERPProgramType.ManualExportAndSetting
-        Dim xml As New Xml
         GlobalVariable.DefaultDBUtil = New POSMySQL.POSControl.CDBUtil
         ' Loads the server and database name before the form opens, so the form starts with these
         ' values set.

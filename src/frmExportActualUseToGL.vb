@@ -23,10 +23,6 @@ Friend Class frmExportActualUseToGL
 
     Private Sub frmExportActualUseToGL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim dt As DataTable
-
-        dt = ExportDataSQL.GetPMSCMCSetting(DefaultDBUtil, DefaultConn)
-
         LoadInventoryDataIntoCombo()
 
         ' This gives the first day of the current month. On the 17th, AddDays(-16) lands on the

@@ -25,7 +25,6 @@ Friend Class frmExportDocumenttoAP
 
         dtSetting = ExportDataSQL.GetPMSCMCSetting(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn)
 
-        strAPExportDocumentType = CStr(0)
         If dtSetting.Rows.Count = 0 Then
             strAPExportDocumentType = ""
         Else

@@ -65,7 +65,7 @@ Friend Class frmGLAccountMaterialMapping
         dtInventory = ExportDataSQL.ListPMSCMCInventoryMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn)
 
         cboInventoryName.Items.Clear()
-        For i = 0 To CInt(dtInventory.Rows.Count - 1)
+        For i = 0 To dtInventory.Rows.Count - 1
             ' A missing export type is set to 1 in memory only, so the later CInt reads of this
             ' column do not fail on DBNull.
             If IsDBNull(dtInventory.Rows(i).Item("GL_ExportType")) Then
@@ -98,7 +98,7 @@ Friend Class frmGLAccountMaterialMapping
         dtGLMapping = ExportDataSQL.ListGL_AccountMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, CInt(dtInventory.Rows(cboInventoryName.SelectedIndex).Item("InventoryID")), CInt(dtInventory.Rows(cboInventoryName.SelectedIndex).Item("GL_ExportType")))
 
         lvwDisplayGLAccountMapping.Items.Clear()
-        For i = 0 To CInt(dtGLMapping.Rows.Count - 1)
+        For i = 0 To dtGLMapping.Rows.Count - 1
 
             ' Nulls become empty strings so the CStr calls here and in the selection handler do
             ' not throw.
@@ -200,7 +200,7 @@ Friend Class frmGLAccountMaterialMapping
         dtGLMapping.Rows(selIndexInDataTable).Item("Cost_AccountNo") = costAccountNo
         dtGLMapping.Rows(selIndexInDataTable).Item("Invent_AccountNo") = inventAccountNo
 
-        If selIndexInDataTable < CInt(dtGLMapping.Rows.Count - 1) Then
+        If selIndexInDataTable < dtGLMapping.Rows.Count - 1 Then
             ' Selecting the next row fires SelectedIndexChanged, which loads that row for editing.
             ' After the last row the boxes are cleared and Update is disabled.
             lvwDisplayGLAccountMapping.Items(selIndexInDataTable).Selected = False

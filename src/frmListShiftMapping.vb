@@ -220,25 +220,25 @@ Friend Class frmListShiftMapping
             Return False
         End If
 
-        If Trim(cboStartHour.SelectedIndex) = 0 Then
+        If cboStartHour.SelectedIndex = 0 Then
             MessageBox.Show("กรุณากำหนดเวลาเริ่มต้นก่อน", "Invalid Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
             cboStartHour.Select()
             Return False
         End If
 
-        If Trim(cboStartMinute.SelectedIndex) = 0 Then
+        If cboStartMinute.SelectedIndex = 0 Then
             MessageBox.Show("กรุณากำหนดเวลาเริ่มต้นก่อน", "Invalid Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
             cboStartMinute.Select()
             Return False
         End If
 
-        If Trim(cboEndHour.SelectedIndex) = 0 Then
+        If cboEndHour.SelectedIndex = 0 Then
             MessageBox.Show("กรุณากำหนดเวลาสิ้นสุดก่อน", "Invalid Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
             cboEndHour.Select()
             Return False
         End If
 
-        If Trim(cboEndMinute.SelectedIndex) = 0 Then
+        If cboEndMinute.SelectedIndex = 0 Then
             MessageBox.Show("กรุณากำหนดเวลาสิ้นสุดก่อน", "Invalid Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
             cboEndMinute.Select()
             Return False

@@ -110,7 +110,6 @@ Partial Class frmMultiplePaymentMappingSetting
     End Sub
 
     Private Function CheckValidUpdatePaymentMapping() As Boolean
-        Dim isValid As Boolean = True
         txtDummyRoom.Text = Trim(txtDummyRoom.Text)
         txtTranCode.Text = Trim(txtTranCode.Text)
 
@@ -127,7 +126,7 @@ Partial Class frmMultiplePaymentMappingSetting
                 Return False
             End If
         End If
-        Return isValid
+        Return True
     End Function
 
     Private Sub xcmdSetMultiplePayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcmdSetMultiplePayment.Click
@@ -186,7 +185,7 @@ Partial Class frmMultiplePaymentMappingSetting
                 ElseIf lvwDisplayPaymentMapping.Items(i).Checked Then
                     ExportDataSQL.DeletePMSCMCPaymentMapping(GlobalVariable.DefaultDBUtil, GlobalVariable.DefaultConn, trans, product_level_id, _dtPaymentMapping.Rows(i).Item("PayTypeID"), _dtPaymentMapping.Rows(i).Item("CreditCardTypeID"))
                     dataString &= _dtPaymentMapping.Rows(i).Item("PayTypeID") & ", "
-                    sbVal.Append("(" & ExportDataSQL.StringForAddPMSCMCPaymentMapping(product_level_id, _dtPaymentMapping.Rows(i).Item("PayTypeID"), _dtPaymentMapping.Rows(i).Item("CreditCardTypeID"), CStr(Me.txtDummyRoom.Text), CStr(tranCode), date_Add) & "), ")
+                    sbVal.Append("(" & ExportDataSQL.StringForAddPMSCMCPaymentMapping(product_level_id, _dtPaymentMapping.Rows(i).Item("PayTypeID"), _dtPaymentMapping.Rows(i).Item("CreditCardTypeID"), Me.txtDummyRoom.Text, tranCode, date_Add) & "), ")
                     cnt += 1
                 End If
             Next

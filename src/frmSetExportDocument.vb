@@ -37,8 +37,7 @@ Friend Class frmSetExportDocument
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        Dim c As Color = Color.Lavender
-        MyBase.BackColor = c
+        MyBase.BackColor = Color.Lavender
 
         _selDocType = selDocType
         _selExportFor = setExportFor
@@ -88,8 +87,8 @@ Friend Class frmSetExportDocument
                             If dtDocumentType.Rows(i)("IsAddReduceDoc") = 0 Then
                                 ' Removing shifts the next row into index i, so i is stepped back
                                 ' to examine it again. The loop limit was fixed at the starting
-                                ' count, so the check on 242 ends the loop once i reaches the
-                                ' shrunken count.
+                                ' count, so the check at the top of the loop ends it once i
+                                ' reaches the shrunken count.
                                 dtDocumentType.Rows.RemoveAt(i)
                                 i = i - 1
                             End If
